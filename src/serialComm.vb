@@ -100,10 +100,10 @@ Public Class serialComm
             strFiles(cntr) = firmwareFiles.Item(cntr)
 
 
-            ' Cutting at the last backslash keeps that backslash, so "…\firmwares\app.bin" is
-            ' listed as "\app.bin". The upload command relies on this leading separator when it
-            ' appends the name to the folder.
-            strFileName(cntr) = strFiles(cntr).Remove(0, strFiles(cntr).LastIndexOf("\"))
+            ' Cutting at the last path separator keeps that separator, so "…\firmwares\app.bin"
+            ' is listed as "\app.bin" (under Mono, "/app.bin"). The upload command relies on this
+            ' leading separator when it appends the name to the folder.
+            strFileName(cntr) = strFiles(cntr).Remove(0, strFiles(cntr).LastIndexOf(IO.Path.DirectorySeparatorChar))
 
             deviceChoice.Items.Add(strFileName(cntr))
         Next cntr
