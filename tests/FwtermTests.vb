@@ -3,20 +3,15 @@ Public Class FwtermTests
 
     <Fact>
     Public Sub ALineSentToTheBoardComesBackInTheResponseBox()
-        Dim board As Process = StartBoard("/dev/ttyACM96")
-        Try
-            Using terminal As New fwterm()
-                terminal.Show()
-                terminal.portChoice.SelectedItem = "/dev/ttyACM96"
-                terminal.baudChoice.SelectedItem = "115200"
-                terminal.openPort_Click(Nothing, EventArgs.Empty)
-                terminal.commandString.Text = "hello board"
-                terminal.sendButton_Click(Nothing, EventArgs.Empty)
-                Assert.True(WaitFor(Function() terminal.responseBox.Text.Contains("hello board"), 10), terminal.responseBox.Text)
-            End Using
-        Finally
-            StopBoard(board)
-        End Try
+        Using board As New Board("/dev/ttyACM96"), terminal As New fwterm()
+            terminal.Show()
+            terminal.portChoice.SelectedItem = "/dev/ttyACM96"
+            terminal.baudChoice.SelectedItem = "115200"
+            terminal.openPort_Click(Nothing, EventArgs.Empty)
+            terminal.commandString.Text = "hello board"
+            terminal.sendButton_Click(Nothing, EventArgs.Empty)
+            Assert.True(WaitFor(Function() terminal.responseBox.Text.Contains("hello board"), 10), terminal.responseBox.Text)
+        End Using
     End Sub
 
     <Fact>

@@ -4,34 +4,24 @@ Public Class SerialCommTests
     <Fact>
     Public Sub StartListsTheBoardsPortAndUpToNineFirmwareFiles()
         NewDesktop(Enumerable.Range(0, 10).Select(Function(i) "fw" & i & ".bin").ToArray())
-        Dim board As Process = StartBoard("/dev/ttyACM90")
-        Try
-            Using form As New serialComm()
-                form.Show()
-                Assert.Contains("Serial Port (/dev/ttyACM90)", form.ComboBox1.Items.Cast(Of String)())
-                Assert.Equal(9, form.deviceChoice.Items.Cast(Of String)().Distinct().Count())
-                Assert.All(form.deviceChoice.Items.Cast(Of String)(), Sub(item) Assert.Matches("^/fw\d\.bin$", item))
-            End Using
-        Finally
-            StopBoard(board)
-        End Try
+        Using board As New Board("/dev/ttyACM90"), form As New serialComm()
+            form.Show()
+            Assert.Contains("Serial Port (/dev/ttyACM90)", form.ComboBox1.Items.Cast(Of String)())
+            Assert.Equal(9, form.deviceChoice.Items.Cast(Of String)().Distinct().Count())
+            Assert.All(form.deviceChoice.Items.Cast(Of String)(), Sub(item) Assert.Matches("^/fw\d\.bin$", item))
+        End Using
     End Sub
 
     <Fact>
     Public Sub ChoosingAPortResetsItAt1200Baud()
         NewDesktop()
-        Dim board As Process = StartBoard("/dev/ttyACM91")
-        Try
-            Using form As New serialComm()
-                form.Show()
-                Run("stty", "-F /dev/ttyACM91 9600")
-                form.ComboBox1.SelectedIndex = -1
-                form.ComboBox1.SelectedItem = "Serial Port (/dev/ttyACM91)"
-                Assert.Equal("1200", Run("stty", "-F /dev/ttyACM91 speed"))
-            End Using
-        Finally
-            StopBoard(board)
-        End Try
+        Using board As New Board("/dev/ttyACM91"), form As New serialComm()
+            form.Show()
+            Run("stty", "-F /dev/ttyACM91 9600")
+            form.ComboBox1.SelectedIndex = -1
+            form.ComboBox1.SelectedItem = "Serial Port (/dev/ttyACM91)"
+            Assert.Equal("1200", Run("stty", "-F /dev/ttyACM91 speed"))
+        End Using
     End Sub
 
     <Fact>
@@ -39,15 +29,12 @@ Public Class SerialCommTests
         NewDesktop()
         Using form As New serialComm()
             form.Show()
-            Dim board As Process = StartBoard("/dev/ttyACM92")
-            Try
+            Using board As New Board("/dev/ttyACM92")
                 For refresh As Integer = 1 To 2
                     form.Button2_Click(Nothing, EventArgs.Empty)
                     Assert.Equal(1, form.ComboBox1.Items.Cast(Of String)().Count(Function(item) item = "Serial Port (/dev/ttyACM92)"))
                 Next
-            Finally
-                StopBoard(board)
-            End Try
+            End Using
         End Using
     End Sub
 
@@ -55,69 +42,61 @@ Public Class SerialCommTests
     Public Sub ProgramRunsTheUploadCommandAndTheBoardGetsTheFirmware()
         Dim desktop As String = NewDesktop("app.bin")
         Dim copy As String = Path.Combine(desktop, "board.bin")
-        Dim board As Process = StartBoard("/dev/ttyACM93", copy)
-        Try
-            Using form As New serialComm()
-                form.Show()
-                form.ComboBox1.SelectedItem = "Serial Port (/dev/ttyACM93)"
-                form.deviceChoice.SelectedIndex = 0
-                form.baudChoice.SelectedIndex = 0
-                form.ProgramButton.Select()
-                form.ProgramButton_Click(Nothing, EventArgs.Empty)
-                Assert.Equal(desktop & "\Firmware_Loader\tools\1.7.0/bossac.exe -i -d --port=/dev/ttyACM93 -U true -w -v -b " &
-                             desktop & "\Firmware_Loader\firmwares/app.bin -R", form.responseBox.Text)
-                Assert.Equal(100, form.ProgressBar1.Value)
-                Assert.True(WaitFor(Function() File.Exists(copy) AndAlso File.ReadAllBytes(copy).SequenceEqual(Firmware), 30))
-            End Using
-        Finally
-            StopBoard(board)
-        End Try
+        Using board As New Board("/dev/ttyACM93", copy), form As New serialComm()
+            form.Show()
+            form.ComboBox1.SelectedItem = "Serial Port (/dev/ttyACM93)"
+            form.deviceChoice.SelectedIndex = 0
+            form.baudChoice.SelectedIndex = 0
+            form.ProgramButton.Select()
+            form.ProgramButton_Click(Nothing, EventArgs.Empty)
+            Assert.Equal(desktop & "\Firmware_Loader\tools\1.7.0/bossac.exe -i -d --port=/dev/ttyACM93 -U true -w -v -b " &
+                         desktop & "\Firmware_Loader\firmwares/app.bin -R", form.responseBox.Text)
+            Assert.Equal(100, form.ProgressBar1.Value)
+            Assert.True(WaitFor(Function() File.Exists(copy) AndAlso File.ReadAllBytes(copy).SequenceEqual(Firmware), 30))
+        End Using
     End Sub
 
     <Fact>
     Public Sub ProgramSaysWhichChoiceIsMissing()
         NewDesktop("app.bin")
-        Dim board As Process = StartBoard("/dev/ttyACM94")
-        Try
-            Using form As New serialComm()
-                form.Show()
-                form.deviceChoice.SelectedIndex = 0
-                Assert.Equal({"Please select 1200bps for Zero Board"}, MessagesShownBy(Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty)))
-                form.deviceChoice.SelectedIndex = -1
-                form.baudChoice.SelectedIndex = 0
-                Assert.Equal({"Please Select a device program to be uploaded from the drop drop list"}, MessagesShownBy(Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty)))
-            End Using
-        Finally
-            StopBoard(board)
-        End Try
+        Using board As New Board("/dev/ttyACM94"), form As New serialComm()
+            form.Show()
+            form.deviceChoice.SelectedIndex = 0
+            Assert.Equal({"Please select 1200bps for Zero Board"}, MessagesShownBy(Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty)))
+            form.deviceChoice.SelectedIndex = -1
+            form.baudChoice.SelectedIndex = 0
+            Assert.Equal({"Please Select a device program to be uploaded from the drop drop list"}, MessagesShownBy(Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty)))
+        End Using
     End Sub
 
+    ' PREPARE restarts the process that runs it, so the built program runs in its own process here,
+    ' and xdotool chooses and clicks as a user would.
     <Fact>
     Public Sub PrepareRunsTheUploadCommandThroughCmdAndRestartsTheProgram()
         Dim desktop As String = NewDesktop("app.bin")
         Dim copy As String = Path.Combine(desktop, "board.bin")
-        Dim board As Process = StartBoard("/dev/ttyACM95", copy)
         Dim marker As String = Guid.NewGuid().ToString()
-        Dim program As Process = Process.Start(New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DeviceProgrammer.exe") & " " & marker) With {.UseShellExecute = False})
-        Try
-            Dim window As String = ""
-            Assert.True(WaitFor(Function()
-                                    window = Run("xdotool", "search --name ""^Device Programmer$""")
-                                    Return window <> ""
-                                End Function, 30))
-            ' DEVICE: its first file, with the mouse; BAUD RATE and COM PORT with the keyboard.
-            Dim port As Integer = Array.IndexOf(IO.Ports.SerialPort.GetPortNames(), "/dev/ttyACM95")
-            Run("xdotool", "mousemove --window " & window & " 425 33 click 1 sleep 0.5 mousemove --window " & window & " 200 52 click 1 sleep 0.3 " &
-                "mousemove --window " & window & " 425 67 click 1 sleep 0.5 key Down sleep 0.3 key Return sleep 0.3 " &
-                "mousemove --window " & window & " 170 67 click 1 sleep 0.5 key Home" & String.Concat(Enumerable.Repeat(" key Down", port)) & " key Return sleep 0.3 " &
-                "mousemove --window " & window & " 258 120 click 1")
-            Assert.True(program.WaitForExit(30000))
-            Assert.True(WaitFor(Function() File.Exists(copy) AndAlso File.ReadAllBytes(copy).SequenceEqual(Firmware), 30))
-            Assert.True(WaitFor(Function() ProcessesWith(marker).Any() AndAlso Run("xdotool", "search --name ""^Device Programmer$""") <> "", 30))
-        Finally
-            Run("kill", String.Join(" ", ProcessesWith(marker)))
-            StopBoard(board)
-        End Try
+        Using board As New Board("/dev/ttyACM95", copy)
+            Dim program As Process = Process.Start(New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DeviceProgrammer.exe") & " " & marker) With {.UseShellExecute = False})
+            Try
+                Dim window As String = ""
+                Assert.True(WaitFor(Function()
+                                        window = Run("xdotool", "search --name ""^Device Programmer$""")
+                                        Return window <> ""
+                                    End Function, 30))
+                ' DEVICE: its first file, with the mouse; BAUD RATE and COM PORT with the keyboard.
+                Dim port As Integer = Array.IndexOf(IO.Ports.SerialPort.GetPortNames(), "/dev/ttyACM95")
+                Run("xdotool", "mousemove --window " & window & " 425 33 click 1 sleep 0.5 mousemove --window " & window & " 200 52 click 1 sleep 0.3 " &
+                    "mousemove --window " & window & " 425 67 click 1 sleep 0.5 key Down sleep 0.3 key Return sleep 0.3 " &
+                    "mousemove --window " & window & " 170 67 click 1 sleep 0.5 key Home" & String.Concat(Enumerable.Repeat(" key Down", port)) & " key Return sleep 0.3 " &
+                    "mousemove --window " & window & " 258 120 click 1")
+                Assert.True(program.WaitForExit(30000))
+                Assert.True(WaitFor(Function() File.Exists(copy) AndAlso File.ReadAllBytes(copy).SequenceEqual(Firmware), 30))
+                Assert.True(WaitFor(Function() ProcessesWith(marker).Any() AndAlso Run("xdotool", "search --name ""^Device Programmer$""") <> "", 30))
+            Finally
+                Run("kill", String.Join(" ", ProcessesWith(marker)))
+            End Try
+        End Using
     End Sub
 
     <Fact>

@@ -8,22 +8,6 @@ Module TestSupport
 
     Public ReadOnly Firmware() As Byte = Enumerable.Range(0, 1000).Select(Function(i) CByte(i Mod 251)).ToArray()
 
-    ' Starts stubs/board at the link; given a copy file, the board writes what it receives there.
-    Function StartBoard(ByVal link As String, Optional ByVal copy As String = "") As Process
-        Dim stubs As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(stubs, "stubs", "board"))
-            stubs = Path.GetDirectoryName(stubs.TrimEnd("/"c))
-        Loop
-        Dim board As Process = Process.Start(Path.Combine(stubs, "stubs", "board"), link & " " & copy)
-        WaitFor(Function() File.Exists(link), 10)
-        Return board
-    End Function
-
-    Sub StopBoard(ByVal board As Process)
-        Run("kill", board.Id.ToString())
-        board.WaitForExit(10000)
-    End Sub
-
     ' Makes a Desktop folder whose Firmware_Loader holds the firmware files and
     ' tools/1.7.0/bossac.exe, and points Mono's Desktop at it.
     Function NewDesktop(ByVal ParamArray firmwareNames() As String) As String
@@ -87,3 +71,26 @@ Module TestSupport
     End Function
 
 End Module
+
+''' <summary>stubs/board at a link, stopped when disposed.</summary>
+Class Board
+    Implements IDisposable
+
+    Private ReadOnly running As Process
+
+    ' Given a copy file, the board also writes what it receives there.
+    Public Sub New(ByVal link As String, Optional ByVal copy As String = "")
+        Dim stubs As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(stubs, "stubs", "board"))
+            stubs = Path.GetDirectoryName(stubs.TrimEnd("/"c))
+        Loop
+        running = Process.Start(Path.Combine(stubs, "stubs", "board"), link & " " & copy)
+        WaitFor(Function() File.Exists(link), 10)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run("kill", running.Id.ToString())
+        running.WaitForExit(10000)
+    End Sub
+
+End Class
