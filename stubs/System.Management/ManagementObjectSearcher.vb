@@ -33,8 +33,7 @@ Public Class ManagementObject
 
     Default Public ReadOnly Property Item(ByVal propertyName As String) As Object
         Get
-            If propertyName = "Name" Then Return name
-            Throw New ArgumentException("Not found: " & propertyName)
+            Return If(propertyName = "Name", name, Nothing)
         End Get
     End Property
 
