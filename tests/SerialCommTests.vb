@@ -81,12 +81,12 @@ Public Class SerialCommTests
             Try
                 Dim window As String = ""
                 Assert.True(WaitFor(Function()
-                                        window = Run("xdotool", "search --name ""^Device Programmer$""")
+                                        window = Run("xdotool", "search --onlyvisible --name ""^Device Programmer$""")
                                         Return window <> ""
                                     End Function, 30))
                 ' DEVICE: its first file, with the mouse; BAUD RATE and COM PORT with the keyboard.
                 Dim port As Integer = Array.IndexOf(IO.Ports.SerialPort.GetPortNames(), "/dev/ttyACM95")
-                Run("xdotool", "mousemove --window " & window & " 425 33 click 1 sleep 0.5 mousemove --window " & window & " 200 52 click 1 sleep 0.3 " &
+                Run("xdotool", "sleep 1 mousemove --window " & window & " 425 33 click 1 sleep 0.5 mousemove --window " & window & " 200 52 click 1 sleep 0.3 " &
                     "mousemove --window " & window & " 425 67 click 1 sleep 0.5 key Down sleep 0.3 key Return sleep 0.3 " &
                     "mousemove --window " & window & " 170 67 click 1 sleep 0.5 key Home" & String.Concat(Enumerable.Repeat(" key Down", port)) & " key Return sleep 0.3 " &
                     "mousemove --window " & window & " 258 120 click 1")
