@@ -33,7 +33,7 @@ Public Class serialComm
     End Sub
 
     Public Sub exitButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExitButton.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Function getProgram() As String
@@ -94,19 +94,22 @@ Public Class serialComm
 
         strPath = folder & "\Firmware_Loader\firmwares"
         Dim strFiles(9) As String
-        Dim firmwareFiles As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(strPath)
-        'populate the combo box with files located in the strPath
-        For cntr = 0 To Math.Min(8, firmwareFiles.Count - 1)
-            strFiles(cntr) = firmwareFiles.Item(cntr)
+        Try
+            Dim firmwareFiles As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(strPath)
+            'populate the combo box with files located in the strPath
+            For cntr = 0 To Math.Min(8, firmwareFiles.Count - 1)
+                strFiles(cntr) = firmwareFiles.Item(cntr)
 
 
-            ' Cutting at the last path separator keeps that separator, so "…\firmwares\app.bin"
-            ' is listed as "\app.bin" (under Mono, "/app.bin"). The upload command relies on this
-            ' leading separator when it appends the name to the folder.
-            strFileName(cntr) = strFiles(cntr).Remove(0, strFiles(cntr).LastIndexOf(IO.Path.DirectorySeparatorChar))
+                ' Cutting at the last path separator keeps that separator, so "…\firmwares\app.bin"
+                ' is listed as "\app.bin" (under Mono, "/app.bin"). The upload command relies on this
+                ' leading separator when it appends the name to the folder.
+                strFileName(cntr) = strFiles(cntr).Remove(0, strFiles(cntr).LastIndexOf(IO.Path.DirectorySeparatorChar))
 
-            deviceChoice.Items.Add(strFileName(cntr))
-        Next cntr
+                deviceChoice.Items.Add(strFileName(cntr))
+            Next cntr
+        Catch err As Exception
+        End Try
 
 
     End Sub
@@ -174,33 +177,31 @@ Public Class serialComm
             flag4 = True
         End If
 
-        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True Then
+        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True And flag6 <> True Then
 
             ' For COM3 and "\app.bin" this gives "…\tools\1.7.0/bossac.exe -i -d --port=COM3 -U
             ' true -w -v -b …\firmwares/app.bin -R".
             finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
 
 
-            ' Uploadcmd is a field. When the block above is skipped, the Shell below uses the
-            ' command built on an earlier click.
             Uploadcmd = finalshelluploadcmd
             finalshellerasecmd = finalshelluploadcmd1 + portselected + finalshellerasecmd2
+
+            ' Shell returns as soon as cmd starts and gives back a process ID, not ticks. It does not
+            ' wait for bossac to finish. "/k" leaves the console open so its output stays readable.
+            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /k " & Uploadcmd, AppWinStyle.NormalFocus)
+
+            responseBox.Text = Uploadcmd
+
+            progresscount = progresscount + 10
+            If progresscount > ProgressBar1.Maximum Then
+
+                progresscount = ProgressBar1.Maximum
+            End If
+            ' progresscount always starts at 0 here, so 0 + 10 + 90 = 100, the ProgressBar default
+            ' Maximum.
+            ProgressBar1.Value = progresscount + 90
         End If
-
-        ' Shell returns as soon as cmd starts and gives back a process ID, not ticks. It does not
-        ' wait for bossac to finish. "/k" leaves the console open so its output stays readable.
-        numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /k " & Uploadcmd, AppWinStyle.NormalFocus)
-
-        responseBox.Text = Uploadcmd
-
-        progresscount = progresscount + 10
-        If progresscount > ProgressBar1.Maximum Then
-
-            progresscount = ProgressBar1.Maximum
-        End If
-        ' progresscount always starts at 0 here, so 0 + 10 + 90 = 100, the ProgressBar default
-        ' Maximum.
-        ProgressBar1.Value = progresscount + 90
 
     End Sub
 
@@ -236,7 +237,7 @@ Public Class serialComm
             flag4 = True
         End If
 
-        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True Then
+        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True And flag6 <> True Then
 
             finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
 
@@ -245,23 +246,22 @@ Public Class serialComm
             finalshellerasecmd = finalshelluploadcmd1 + portselected + finalshellerasecmd2
 
 
+            ' "/c" closes the console when bossac ends, unlike PROGRAM's "/k".
+            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /c " & Uploadcmd, AppWinStyle.NormalFocus)
+
+            responseBox.Text = Uploadcmd
+
+            progresscount = progresscount + 10
+            If progresscount > ProgressBar1.Maximum Then
+
+                progresscount = ProgressBar1.Maximum
+            End If
+            ProgressBar1.Value = progresscount + 90
+            ' The restart reloads the form, so Load lists ports and files again and repeats the 1200
+            ' baud reset.
+            Application.Restart()
+            Button3.Enabled = False
         End If
-
-        ' "/c" closes the console when bossac ends, unlike PROGRAM's "/k".
-        numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /c " & Uploadcmd, AppWinStyle.NormalFocus)
-
-        responseBox.Text = Uploadcmd
-
-        progresscount = progresscount + 10
-        If progresscount > ProgressBar1.Maximum Then
-
-            progresscount = ProgressBar1.Maximum
-        End If
-        ProgressBar1.Value = progresscount + 90
-        ' The restart reloads the form, so Load lists ports and files again and repeats the 1200
-        ' baud reset.
-        Application.Restart()
-        Button3.Enabled = False
     End Sub
 
 

@@ -10,6 +10,18 @@ Public Class SerialCommTests
             Assert.Equal(9, form.deviceChoice.Items.Cast(Of String)().Distinct().Count())
             Assert.All(form.deviceChoice.Items.Cast(Of String)(), Sub(item) Assert.Matches("^/fw\d\.bin$", item))
         End Using
+        ' Without the firmwares folder the window opens with no error, and DEVICE empty.
+        Directory.Delete(Path.Combine(NewDesktop(), "Firmware_Loader", "firmwares"))
+        Dim errors As New List(Of Exception)
+        Dim recordError As Threading.ThreadExceptionEventHandler = Sub(sender, e) errors.Add(e.Exception)
+        AddHandler Application.ThreadException, recordError
+        Using board As New Board("/dev/ttyACM90"), form As New serialComm()
+            form.Show()
+            RemoveHandler Application.ThreadException, recordError
+            Assert.Empty(errors)
+            Assert.Contains("Serial Port (/dev/ttyACM90)", form.ComboBox1.Items.Cast(Of String)())
+            Assert.Empty(form.deviceChoice.Items)
+        End Using
     End Sub
 
     <Fact>
@@ -56,16 +68,22 @@ Public Class SerialCommTests
         End Using
     End Sub
 
+    ' PROGRAM and PREPARE: a missing choice gives its message, and no command runs.
     <Fact>
-    Public Sub ProgramSaysWhichChoiceIsMissing()
+    Public Sub ProgramAndPrepareSayWhichChoiceIsMissingAndRunNothing()
         NewDesktop("app.bin")
         Using board As New Board("/dev/ttyACM94"), form As New serialComm()
             form.Show()
-            form.deviceChoice.SelectedIndex = 0
-            Assert.Equal({"Please select 1200bps for Zero Board"}, MessagesShownBy(Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty)))
-            form.deviceChoice.SelectedIndex = -1
-            form.baudChoice.SelectedIndex = 0
-            Assert.Equal({"Please Select a device program to be uploaded from the drop drop list"}, MessagesShownBy(Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty)))
+            For Each click As Action In {Sub() form.ProgramButton_Click(Nothing, EventArgs.Empty), Sub() form.Button3_Click(Nothing, EventArgs.Empty)}
+                form.deviceChoice.SelectedIndex = 0
+                form.baudChoice.SelectedIndex = -1
+                Assert.Equal({"Please select 1200bps for Zero Board"}, MessagesShownBy(click))
+                form.deviceChoice.SelectedIndex = -1
+                form.baudChoice.SelectedIndex = 0
+                Assert.Equal({"Please Select a device program to be uploaded from the drop drop list"}, MessagesShownBy(click))
+                Assert.Equal("", form.responseBox.Text)
+                Assert.Equal(0, form.ProgressBar1.Value)
+            Next
         End Using
     End Sub
 
