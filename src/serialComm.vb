@@ -16,9 +16,9 @@ Public Class serialComm
     Dim refreshflag As Boolean
     Dim deviceselected As String
     Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-    Dim finalshelluploadcmd1 = folder & "\Firmware_Loader\tools\1.7.0/bossac.exe -i -d --port="
-    Dim finalshelluploadcmd2 = " -U true -w -v -b " & folder & "\Firmware_Loader\firmwares"
-    Dim finalshelluploadcmd3 = " -R"
+    Dim finalshelluploadcmd1 = """" & folder & "\Firmware_Loader\tools\1.7.0/bossac.exe"" -i -d --port="
+    Dim finalshelluploadcmd2 = " -U true -w -v -b """ & folder & "\Firmware_Loader\firmwares"
+    Dim finalshelluploadcmd3 = """ -R"
     Dim finalshellerasecmd2 = " -U true -i -e"
     Dim finalshelluploadcmd4 = " -U true -w -v -b " & folder & "\Firmware_Loader\firmwares"
     Dim finalshellerasecmd As String
@@ -179,8 +179,8 @@ Public Class serialComm
 
         If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True And flag6 <> True Then
 
-            ' For COM3 and "\app.bin" this gives "…\tools\1.7.0/bossac.exe -i -d --port=COM3 -U
-            ' true -w -v -b …\firmwares/app.bin -R".
+            ' For COM3 and "\app.bin" this gives ""…\tools\1.7.0/bossac.exe" -i -d --port=COM3 -U
+            ' true -w -v -b "…\firmwares/app.bin" -R".
             finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
 
 
@@ -189,7 +189,9 @@ Public Class serialComm
 
             ' Shell returns as soon as cmd starts and gives back a process ID, not ticks. It does not
             ' wait for bossac to finish. "/k" leaves the console open so its output stays readable.
-            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /k " & Uploadcmd, AppWinStyle.NormalFocus)
+            ' cmd drops the first and the last quote of a line that starts with one, so the line is
+            ' quoted once more around the command's own quotes.
+            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /k """ & Uploadcmd & """", AppWinStyle.NormalFocus)
 
             responseBox.Text = Uploadcmd
 
@@ -247,7 +249,7 @@ Public Class serialComm
 
 
             ' "/c" closes the console when bossac ends, unlike PROGRAM's "/k".
-            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /c " & Uploadcmd, AppWinStyle.NormalFocus)
+            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /c """ & Uploadcmd & """", AppWinStyle.NormalFocus)
 
             responseBox.Text = Uploadcmd
 

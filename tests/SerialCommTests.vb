@@ -52,8 +52,8 @@ Public Class SerialCommTests
 
     <Fact>
     Public Sub ProgramRunsTheUploadCommandAndTheBoardGetsTheFirmware()
-        Dim desktop As String = NewDesktop("app.bin")
-        Dim copy As String = Path.Combine(desktop, "board.bin")
+        Dim desktop As String = NewDesktop("app 1.bin")
+        Dim copy As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Using board As New Board("/dev/ttyACM93", copy), form As New serialComm()
             form.Show()
             form.ComboBox1.SelectedItem = "Serial Port (/dev/ttyACM93)"
@@ -61,8 +61,8 @@ Public Class SerialCommTests
             form.baudChoice.SelectedIndex = 0
             form.ProgramButton.Select()
             form.ProgramButton_Click(Nothing, EventArgs.Empty)
-            Assert.Equal(desktop & "\Firmware_Loader\tools\1.7.0/bossac.exe -i -d --port=/dev/ttyACM93 -U true -w -v -b " &
-                         desktop & "\Firmware_Loader\firmwares/app.bin -R", form.responseBox.Text)
+            Assert.Equal("""" & desktop & "\Firmware_Loader\tools\1.7.0/bossac.exe"" -i -d --port=/dev/ttyACM93 -U true -w -v -b """ &
+                         desktop & "\Firmware_Loader\firmwares/app 1.bin"" -R", form.responseBox.Text)
             Assert.Equal(100, form.ProgressBar1.Value)
             Assert.True(WaitFor(Function() File.Exists(copy) AndAlso File.ReadAllBytes(copy).SequenceEqual(Firmware), 30))
         End Using
@@ -91,8 +91,8 @@ Public Class SerialCommTests
     ' and xdotool chooses and clicks as a user would.
     <Fact>
     Public Sub PrepareRunsTheUploadCommandThroughCmdAndRestartsTheProgram()
-        Dim desktop As String = NewDesktop("app.bin")
-        Dim copy As String = Path.Combine(desktop, "board.bin")
+        NewDesktop("app.bin")
+        Dim copy As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim marker As String = Guid.NewGuid().ToString()
         Using board As New Board("/dev/ttyACM95", copy)
             Dim program As Process = Process.Start(New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DeviceProgrammer.exe") & " " & marker) With {.UseShellExecute = False})

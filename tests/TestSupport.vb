@@ -9,9 +9,10 @@ Module TestSupport
     Public ReadOnly Firmware() As Byte = Enumerable.Range(0, 1000).Select(Function(i) CByte(i Mod 251)).ToArray()
 
     ' Makes a Desktop folder whose Firmware_Loader holds the firmware files and
-    ' tools/1.7.0/bossac.exe, and points Mono's Desktop at it.
+    ' tools/1.7.0/bossac.exe, and points Mono's Desktop at it. Its path holds a space, as a
+    ' Desktop under a user's full name does.
     Function NewDesktop(ByVal ParamArray firmwareNames() As String) As String
-        Dim desktop As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Dim desktop As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & " Desktop")
         Dim firmwares As String = Path.Combine(desktop, "Firmware_Loader", "firmwares")
         Dim tools As String = Path.Combine(desktop, "Firmware_Loader", "tools", "1.7.0")
         Directory.CreateDirectory(firmwares)
