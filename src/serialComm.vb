@@ -179,8 +179,8 @@ Public Class serialComm
 
         If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True And flag6 <> True Then
 
-            ' For COM3 and "\app.bin" this gives ""…\tools\1.7.0/bossac.exe" -i -d --port=COM3 -U
-            ' true -w -v -b "…\firmwares/app.bin" -R".
+            ' For COM3 and "\app.bin" this gives the line "…\tools\1.7.0/bossac.exe" -i -d
+            ' --port=COM3 -U true -w -v -b "…\firmwares/app.bin" -R
             finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
 
 

@@ -12,8 +12,10 @@ Module cmd
         Dim line As String = String.Join(" ", args)
         Dim keep As Boolean = Not line.StartsWith("/c", StringComparison.OrdinalIgnoreCase)
         If line.StartsWith("/") Then line = line.Substring(2).Trim()
-        If line.StartsWith("""") Then line = line.Substring(1)
-        If line.Contains("""") Then line = line.Remove(line.LastIndexOf(""""c), 1)
+        If line.StartsWith("""") Then
+            line = line.Substring(1)
+            If line.Contains("""") Then line = line.Remove(line.LastIndexOf(""""c), 1)
+        End If
         Dim exitCode As Integer = Run(line)
         If keep AndAlso Not Console.IsInputRedirected Then
             line = Console.ReadLine()
