@@ -152,32 +152,32 @@ Public Class serialComm
     Public Sub ProgramButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramButton.Click
 
         deviceselected = deviceChoice.SelectedItem
-        Dim flag4, flag6, flag5 As Boolean
+        Dim noBaudRate, noDevice, noPort As Boolean
         Dim finalshelluploadcmd As String
         Dim progresscount As Integer
         Dim numOfTicks As Long
         Dim signlessdeviceselected As String = Nothing
         If String.IsNullOrEmpty(deviceselected) Then
             MsgBox("Please Select a device program to be uploaded from the drop drop list")
-            flag6 = True
+            noDevice = True
         End If
-        If Not flag6 Then
+        If Not noDevice Then
             signlessdeviceselected = deviceselected
             signlessdeviceselected = signlessdeviceselected.Replace("\"c, "/"c)
         End If
 
         If String.IsNullOrEmpty(portselected) Then
             MsgBox("Please Select a COM Port from the drop down list")
-            flag5 = True
+            noPort = True
         End If
 
 
         If String.IsNullOrEmpty(baudChoice.Text) Then
             MsgBox("Please select 1200bps for Zero Board")
-            flag4 = True
+            noBaudRate = True
         End If
 
-        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True And flag6 <> True Then
+        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And noBaudRate <> True And noPort <> True And noDevice <> True Then
 
             ' For COM3 and "\app.bin" this gives the line "…\tools\1.7.0/bossac.exe" -i -d
             ' --port=COM3 -U true -w -v -b "…\firmwares/app.bin" -R
@@ -214,32 +214,32 @@ Public Class serialComm
 
     Public Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         deviceselected = deviceChoice.SelectedItem
-        Dim flag4, flag6, flag5 As Boolean
+        Dim noBaudRate, noDevice, noPort As Boolean
         Dim finalshelluploadcmd As String
         Dim progresscount As Integer
         Dim numOfTicks As Long
         Dim signlessdeviceselected As String = Nothing
         If String.IsNullOrEmpty(deviceselected) Then
             MsgBox("Please Select a device program to be uploaded from the drop drop list")
-            flag6 = True
+            noDevice = True
         End If
-        If Not flag6 Then
+        If Not noDevice Then
             signlessdeviceselected = deviceselected
             signlessdeviceselected = signlessdeviceselected.Replace("\"c, "/"c)
         End If
 
         If String.IsNullOrEmpty(portselected) Then
             MsgBox("Please Select a COM Port from the drop down list")
-            flag5 = True
+            noPort = True
         End If
 
 
         If String.IsNullOrEmpty(baudChoice.Text) Then
             MsgBox("Please select 1200bps for Zero Board")
-            flag4 = True
+            noBaudRate = True
         End If
 
-        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And flag4 <> True And flag5 <> True And flag6 <> True Then
+        If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And noBaudRate <> True And noPort <> True And noDevice <> True Then
 
             finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
 
