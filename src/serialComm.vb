@@ -42,7 +42,7 @@ Public Class serialComm
         Return s
     End Function
 
-    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Sub serialComm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim SplitItems1() As String
         Dim SplitItems2() As String
