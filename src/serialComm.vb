@@ -37,9 +37,7 @@ Public Class serialComm
     End Sub
 
     Function getProgram() As String
-        Dim s As String
-        s = deviceChoice.SelectedItem
-        Return s
+        Return deviceChoice.SelectedItem
     End Function
 
     Public Sub serialComm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -71,9 +69,7 @@ Public Class serialComm
             ' before ")" gives "COM3". A name without "(" throws, the Catch swallows it, and
             ' portselected keeps its earlier value.
             SplitItems1 = str.Split("(")
-            Dim strSplitItems As String
-            strSplitItems = SplitItems1(1)
-            SplitItems2 = strSplitItems.Split(")")
+            SplitItems2 = SplitItems1(1).Split(")")
 
             portselected = SplitItems2(0)
             With Me.SerialPort1
@@ -125,9 +121,7 @@ Public Class serialComm
 
         Try
             SplitItems1 = str.Split("(")
-            Dim strSplitItems As String
-            strSplitItems = SplitItems1(1)
-            SplitItems2 = strSplitItems.Split(")")
+            SplitItems2 = SplitItems1(1).Split(")")
 
             portselected = SplitItems2(0)
 
@@ -153,17 +147,14 @@ Public Class serialComm
 
         deviceselected = deviceChoice.SelectedItem
         Dim noBaudRate, noDevice, noPort As Boolean
-        Dim finalshelluploadcmd As String
         Dim progresscount As Integer
-        Dim numOfTicks As Long
         Dim signlessdeviceselected As String = Nothing
         If String.IsNullOrEmpty(deviceselected) Then
             MsgBox("Please Select a device program to be uploaded from the drop drop list")
             noDevice = True
         End If
         If Not noDevice Then
-            signlessdeviceselected = deviceselected
-            signlessdeviceselected = signlessdeviceselected.Replace("\"c, "/"c)
+            signlessdeviceselected = deviceselected.Replace("\"c, "/"c)
         End If
 
         If String.IsNullOrEmpty(portselected) Then
@@ -181,17 +172,13 @@ Public Class serialComm
 
             ' For COM3 and "\app.bin" this gives the line "…\tools\1.7.0/bossac.exe" -i -d
             ' --port=COM3 -U true -w -v -b "…\firmwares/app.bin" -R
-            finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
-
-
-            Uploadcmd = finalshelluploadcmd
+            Uploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
             finalshellerasecmd = finalshelluploadcmd1 + portselected + finalshellerasecmd2
 
-            ' Shell returns as soon as cmd starts and gives back a process ID, not ticks. It does not
-            ' wait for bossac to finish. "/k" leaves the console open so its output stays readable.
-            ' cmd drops the first and the last quote of a line that starts with one, so the line is
-            ' quoted once more around the command's own quotes.
-            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /k """ & Uploadcmd & """", AppWinStyle.NormalFocus)
+            ' Shell returns as soon as cmd starts and does not wait for bossac to finish. "/k" leaves the
+            ' console open so its output stays readable. cmd drops the first and the last quote of a line
+            ' that starts with one, so the line is quoted once more around the command's own quotes.
+            Shell("c:\WINDOWS\system32\cmd.exe /k """ & Uploadcmd & """", AppWinStyle.NormalFocus)
 
             responseBox.Text = Uploadcmd
 
@@ -215,17 +202,14 @@ Public Class serialComm
     Public Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         deviceselected = deviceChoice.SelectedItem
         Dim noBaudRate, noDevice, noPort As Boolean
-        Dim finalshelluploadcmd As String
         Dim progresscount As Integer
-        Dim numOfTicks As Long
         Dim signlessdeviceselected As String = Nothing
         If String.IsNullOrEmpty(deviceselected) Then
             MsgBox("Please Select a device program to be uploaded from the drop drop list")
             noDevice = True
         End If
         If Not noDevice Then
-            signlessdeviceselected = deviceselected
-            signlessdeviceselected = signlessdeviceselected.Replace("\"c, "/"c)
+            signlessdeviceselected = deviceselected.Replace("\"c, "/"c)
         End If
 
         If String.IsNullOrEmpty(portselected) Then
@@ -241,15 +225,12 @@ Public Class serialComm
 
         If String.IsNullOrEmpty(ComboBox1.SelectedText) And String.IsNullOrEmpty(deviceChoice.SelectedText) And noBaudRate <> True And noPort <> True And noDevice <> True Then
 
-            finalshelluploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
-
-
-            Uploadcmd = finalshelluploadcmd
+            Uploadcmd = finalshelluploadcmd1 + portselected + finalshelluploadcmd2 + signlessdeviceselected + finalshelluploadcmd3
             finalshellerasecmd = finalshelluploadcmd1 + portselected + finalshellerasecmd2
 
 
             ' "/c" closes the console when bossac ends, unlike PROGRAM's "/k".
-            numOfTicks = Shell("c:\WINDOWS\system32\cmd.exe /c """ & Uploadcmd & """", AppWinStyle.NormalFocus)
+            Shell("c:\WINDOWS\system32\cmd.exe /c """ & Uploadcmd & """", AppWinStyle.NormalFocus)
 
             responseBox.Text = Uploadcmd
 
@@ -296,9 +277,7 @@ Public Class serialComm
 
         Try
             SplitItems1 = str.Split("(")
-            Dim strSplitItems As String
-            strSplitItems = SplitItems1(1)
-            SplitItems2 = strSplitItems.Split(")")
+            SplitItems2 = SplitItems1(1).Split(")")
 
             portselected = SplitItems2(0)
 
